@@ -1,17 +1,17 @@
-Imports System.Net.Sockets
-
 ' The main form as the program runs it, with the stand-in browser engine (MONO_BROWSER_ENGINE=webkit)
 ' writing each script that reaches the page to standard output.
 Public Class ReceiveTests
     Implements IDisposable
 
-    Private Const Port As Integer = 19876
+    ' A closed form keeps its receiver, so each test listens on ports of its own.
+    Private Shared nextPort As Integer = 19876
+    Private ReadOnly port As Integer = Threading.Interlocked.Add(nextPort, 2)
     Private ReadOnly scripts As New IO.StringWriter()
-    Private ReadOnly console As IO.TextWriter = System.Console.Out
+    Private ReadOnly standardOutput As IO.TextWriter = System.Console.Out
     Private ReadOnly form As New frmMain
 
     Public Sub New()
-        My.Settings.port = Port
+        My.Settings.port = port
         My.Settings.htmlPage = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "decode_map_sample.htm")
         My.Settings.javaScriptFunction = "showLocation"
         My.Settings.useDecoding = True
@@ -20,11 +20,11 @@ Public Class ReceiveTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         form.Close()
-        System.Console.SetOut(console)
+        System.Console.SetOut(standardOutput)
     End Sub
 
     ' Sends a datagram to the port on loopback and lets the form work until it shows the message.
-    Private Sub Send(message As String, Optional toPort As Integer = Port)
+    Private Sub Send(message As String, toPort As Integer)
         Using client As New UdpClient()
             client.Send(Text.Encoding.ASCII.GetBytes(message), message.Length, "127.0.0.1", toPort)
         End Using
@@ -39,11 +39,11 @@ Public Class ReceiveTests
     <Fact>
     Public Sub EveryDatagramReachesThePage()
         form.Show()
-        Assert.Equal("UDP: 19876", form.lblPort.Text)
+        Assert.Equal("UDP: " & port, form.lblPort.Text)
         Assert.Equal("Running", form.lblEnabled.Text)
 
-        Send("51.5;-0.12")
-        Send("48.85;2.35")
+        Send("51.5;-0.12", port)
+        Send("48.85;2.35", port)
         Assert.Contains("showLocation(51.5,-0.12)", scripts.ToString())
         Assert.Contains("showLocation(48.85,2.35)", scripts.ToString())
     End Sub
@@ -51,12 +51,12 @@ Public Class ReceiveTests
     <Fact>
     Public Sub DecodingPassesOnlyTwoNumbersAndRawModePassesTheString()
         form.Show()
-        Send("51.5;-0.12;7")
-        Send("north;west")
+        Send("51.5;-0.12;7", port)
+        Send("north;west", port)
         Assert.DoesNotContain("showLocation", scripts.ToString())
 
         My.Settings.useDecoding = False
-        Send("51.5;-0.12")
+        Send("51.5;-0.12", port)
         Assert.Contains("showLocation(""51.5;-0.12"")", scripts.ToString())
     End Sub
 
@@ -71,7 +71,7 @@ Public Class ReceiveTests
                     Dim setup = TryCast(open, frmSetup)
                     If setup IsNot Nothing Then
                         answer.Stop()
-                        setup.inpUdpPort.Text = CStr(Port + 1)
+                        setup.inpUdpPort.Text = CStr(port + 1)
                         setup.inpHtmlPage.Text = My.Settings.htmlPage
                         setup.cmdOk.PerformClick()
                         If setup.DialogResult <> DialogResult.OK Then setup.Close()
@@ -82,8 +82,8 @@ Public Class ReceiveTests
         answer.Start()
         form.mnuSetup.PerformClick()
 
-        Assert.Equal("UDP: 19877", form.lblPort.Text)
-        Send("48.85;2.35", Port + 1)
+        Assert.Equal("UDP: " & (port + 1), form.lblPort.Text)
+        Send("48.85;2.35", port + 1)
         Assert.Contains("showLocation(48.85,2.35)", scripts.ToString())
     End Sub
 End Class
