@@ -67,15 +67,19 @@ Public Class frmMain
                 ' ASCII turns every byte above 127 into '?'.
                 Dim returnData As String = Encoding.ASCII.GetString(receiveBytes)
                 ' Controls may only be touched on the UI thread, so each message is marshalled
-                ' there; Invoke waits until the handler returns before the next Receive.
-                Me.Invoke(New processMessageDelegate(AddressOf receivedMessage), RemoteIpEndPoint.Address.ToString(), returnData)
+                ' there; Invoke waits until the handler returns before the next Receive. A message
+                ' the handler fails on, e.g. while no page is loaded, does not end the receiving.
+                Try
+                    Me.Invoke(New processMessageDelegate(AddressOf receivedMessage), RemoteIpEndPoint.Address.ToString(), returnData)
+                Catch ex As Exception
+                End Try
             End While
         Catch ex As Exception
         End Try
     End Sub
 
     Private Sub receivedMessage(IP As String, message As String)
-        lblLastReceived.Text = DateTime.Now.ToString("dd/MM/yyyy hh:mm:ss")
+        lblLastReceived.Text = DateTime.Now.ToString("dd/MM/yyyy HH:mm:ss")
         lblLastIP.Text = IP
         lblLastMessage.Text = message
 
@@ -90,11 +94,11 @@ Public Class frmMain
     Private Function decodeString(message As String, ByRef latitude As Decimal, ByRef longitude As Decimal) As Boolean
         ' decode a string given as Latitude;Longitude
         Dim splitResult() = message.Split(";")
-        ' Only exactly two numeric parts count, e.g. "51.5;-0.12" gives 51.5 and -0.12. Anything
-        ' else returns False and nothing is plotted.
-        If splitResult.Count = 2 AndAlso IsNumeric(splitResult(0)) AndAlso IsNumeric(splitResult(1)) Then
-            latitude = Decimal.Parse(splitResult(0))
-            longitude = Decimal.Parse(splitResult(1))
+        ' Only exactly two numeric parts count, with a dot as decimal point whatever the machine's
+        ' locale, e.g. "51.5;-0.12" gives 51.5 and -0.12. Anything else returns False and nothing
+        ' is plotted.
+        If splitResult.Count = 2 AndAlso Decimal.TryParse(splitResult(0), Globalization.NumberStyles.Float, Globalization.CultureInfo.InvariantCulture, latitude) AndAlso
+            Decimal.TryParse(splitResult(1), Globalization.NumberStyles.Float, Globalization.CultureInfo.InvariantCulture, longitude) Then
             Return True
         Else
             Return False

@@ -50,9 +50,9 @@ Public Class frmSetup
 
     Private Sub frmSetup_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         loadSettings()
-        ' This runs after loadSettings, so it replaces the stored page path on every load, or
-        ' clears it if the sample file is missing.
-        loadDefaultHtmlPage()
+        ' Until a first setup is completed (port 0), the sample page next to the program is offered
+        ' in place of the stored default name; after that the stored page is kept.
+        If My.Settings.port = 0 Then loadDefaultHtmlPage()
     End Sub
 
     ''' <summary>

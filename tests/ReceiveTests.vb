@@ -38,14 +38,32 @@ Public Class ReceiveTests
 
     <Fact>
     Public Sub EveryDatagramReachesThePage()
-        form.Show()
-        Assert.Equal("UDP: " & port, form.lblPort.Text)
-        Assert.Equal("Running", form.lblEnabled.Text)
+        ' On a machine whose decimal separator is a comma, too, the dot is the decimal point.
+        Dim machineCulture = Threading.Thread.CurrentThread.CurrentCulture
+        Dim commaCulture As New Globalization.CultureInfo("fr-FR")
+        Threading.Thread.CurrentThread.CurrentCulture = commaCulture
+        Try
+            form.Show()
+            Assert.Equal("UDP: " & port, form.lblPort.Text)
+            Assert.Equal("Running", form.lblEnabled.Text)
 
+            Send("51.5;-0.12", port)
+            Send("48.85;2.35", port)
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = machineCulture
+        End Try
+        ' Mono's WebBrowser writes the numbers into the script in the machine's format.
+        Assert.Contains(String.Format(commaCulture, "showLocation({0},{1})", 51.5D, -0.12D), scripts.ToString())
+        Assert.Contains(String.Format(commaCulture, "showLocation({0},{1})", 48.85D, 2.35D), scripts.ToString())
+    End Sub
+
+    <Fact>
+    Public Sub AMessageThePageCannotTakeDoesNotStopTheReceiver()
+        My.Settings.htmlPage = String.Empty
+        form.Show()
         Send("51.5;-0.12", port)
         Send("48.85;2.35", port)
-        Assert.Contains("showLocation(51.5,-0.12)", scripts.ToString())
-        Assert.Contains("showLocation(48.85,2.35)", scripts.ToString())
+        Assert.Equal("Running", form.lblEnabled.Text)
     End Sub
 
     <Fact>

@@ -5,8 +5,12 @@ Public Class SetupTests
     <Fact>
     Public Sub OkSavesOnlyValidSettings()
         Dim page = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "decode_map_sample.htm")
+        ' The test assembly stands for a page the user chose in an earlier setup; Setup shows it again.
+        My.Settings.port = 19875
+        My.Settings.htmlPage = GetType(SetupTests).Assembly.Location
         Using setup As New frmSetup
             setup.Show()
+            Assert.Equal(My.Settings.htmlPage, setup.inpHtmlPage.Text)
 
             setup.inpUdpPort.Text = "000080"
             setup.inpHtmlPage.Text = page & ".missing"
