@@ -119,7 +119,7 @@ Public Class frmMain
 
     End Sub
 
-    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmMain_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         lblLastReceived.Text = String.Empty
         lblLastMessage.Text = String.Empty
         lblLastIP.Text = String.Empty
